@@ -1,0 +1,6 @@
+''' <summary>
+''' The designer partial builds everything; the viewer starts with Result and Results unset.
+''' </summary>
+Public Class frmResults
+
+End Class
