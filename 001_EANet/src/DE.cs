@@ -159,7 +159,7 @@ namespace EA.Net
 						r5 = (int)Math.Floor(RND.rndDouble() * this._DEConfig.NP);   
 					}  while ((r5 == Cio) || ((r5 == r4) || ((r5 == r3) || ((r5 == r2) || (r5 == r1)))));
                     //*************************************************
-                    indNew = new double[NVars];
+                    indNew = (double[])pop[Cio].Clone();
                     r1a = (int)(RND.rndDouble() * (NVars - 1));
                     
                     if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_best_1_bin)
@@ -225,7 +225,7 @@ namespace EA.Net
                     else if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_rand_to_best_1_bin)
                     {
                         // Faz Alteracao a Partir do Melhor Individuo Atualizado do Passo 
-                        for (m = 0; m <= NVars - 1; m = (m + 1) % NVars, m++)
+                        for (m = 0; m <= NVars - 1; m++)
                         {
                             if (RND.rndDouble() < DEConfig.CR | m == NVars - 1)
                             {
@@ -259,7 +259,7 @@ namespace EA.Net
                             n = n + 1;
                         } while ((RND.rndDouble() < DEConfig.CR) & (n < NVars));
                     }
-                    else if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_best_1_exp)
+                    else if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_best_2_exp)
                     {
                         n = 0;
                         do

@@ -85,6 +85,7 @@ namespace EA.Net
 
             this.FlagRigid = this._GAConfig.FlagRigid;
             this.FlagSharing = this._GAConfig.FlagSharing;
+            this.SharingDistance = this._GAConfig.SharingDistance;
             this.ProbCrossover = this._GAConfig.ProbCrossover;
             this.ProbMutation = this._GAConfig.ProbMutation;
             this.n_distribution_c = this._GAConfig.IndexDistribuitionCross;
@@ -101,7 +102,6 @@ namespace EA.Net
 
             double rnd;
 
-            List<double> l = new List<double>();
             for (int i = 0; i <= MaxPopSize - 1; i++)
             {
                 OldPopulation.Add(new Genoma());
@@ -132,7 +132,7 @@ namespace EA.Net
                 NewPopulation = TempGenoma;
 
                 Evaluate(gen);  //We need to evaluate the new individual including the objective and fitness for all individuals in the new population
-                l.Add(this.BestEver.Objective);
+                this._FOList.Add(this.BestEver.Objective);
                 if (bckProcess != null)
                 {
                     bckProcess.ReportProgress((int)(((float)gen / (float)MaxGen) * 100), gen);

@@ -189,6 +189,7 @@ Public Class SmapBase
         Rsup = New List(Of Double)
         Eb = New List(Of Double)
         Ec = New List(Of Double)
+        Rc = New List(Of Double)
 
         ' New Double(N - 1) {} has N elements, all zero; with NumeroPeriodos 0 the series would be
         ' empty.
@@ -208,6 +209,7 @@ Public Class SmapBase
         Eb.AddRange(New Double(NumeroPeriodos - 1) {})
         Ed.AddRange(New Double(NumeroPeriodos - 1) {})
         Ec.AddRange(New Double(NumeroPeriodos - 1) {})
+        Rc.AddRange(New Double(NumeroPeriodos - 1) {})
 
         ' Replaces any earlier optimizer settings with fresh instances.
         Me.DeConfig = New EA.Net.DEConfig()

@@ -139,6 +139,7 @@ Public Module Vars
         RedimensionaArray(smap.Rsup, NumeroPeriodos)
         RedimensionaArray(smap.Ed, NumeroPeriodos)
         RedimensionaArray(smap.Ec, NumeroPeriodos)
+        RedimensionaArray(smap.Rc, NumeroPeriodos)
         RedimensionaArray(smap.Rec, NumeroPeriodos)
         RedimensionaArray(smap.Precipitacao, NumeroPeriodos)
         RedimensionaArray(smap.VazaoObservada, NumeroPeriodos)

@@ -19,6 +19,7 @@ Public Class frmConfig
         txtF.Text = Vars.ProblemaSMAP.DeConfig.F.ToString("F2")
         txtMaxGenDE.Text = Vars.ProblemaSMAP.DeConfig.MaxGEN.ToString()
         txtPopSizeDE.Text = Vars.ProblemaSMAP.DeConfig.NP.ToString()
+        cboEstrategiaDE.SelectedIndex = CInt(Vars.ProblemaSMAP.DeConfig.Estrategia)
         chkFlagAutoNP.Checked = Vars.ProblemaSMAP.DeConfig.FlagAutoNP
         ' Setting Checked to the value it already has raises no CheckedChanged, so the handler is
         ' called directly to sync txtPopSizeDE.Enabled with the loaded flag.
@@ -98,6 +99,7 @@ Public Class frmConfig
         Vars.ProblemaSMAP.DeConfig.MaxGEN = txtMaxGenDE.Text
         Vars.ProblemaSMAP.DeConfig.NP = txtPopSizeDE.Text
         Vars.ProblemaSMAP.DeConfig.FlagAutoNP = chkFlagAutoNP.Checked
+        Vars.ProblemaSMAP.DeConfig.Estrategia = CType(cboEstrategiaDE.SelectedIndex, EA.Net.Vars.eEstrategiaDE)
         'GA
         Vars.ProblemaSMAP.GAConfig.ProbCrossover = txtSelecaoGA.Text
         Vars.ProblemaSMAP.GAConfig.ProbMutation = txtMutacaoGA.Text

@@ -50,6 +50,7 @@ Public Class frmDados
         For I = 0 To ProblemaSMAP.Precipitacao.Count - 1
             ProblemaSMAP.Precipitacao(I) = CDbl(gridPrecipitacao_Sheet1.Cells(I, 1).Value)
         Next
+        ProblemaSMAP.VazaoMediaObservada = 0
         For I = 0 To ProblemaSMAP.VazaoObservada.Count - 1
             ProblemaSMAP.VazaoObservada(I) = CDbl(gridVazaoObservada_Sheet1.Cells(I, 1).Value)
             ' Sums observed flow here; the division after the loop turns the sum into the mean,

@@ -211,14 +211,12 @@ Partial Public Class frmSmap
             If MessageBox.Show(My.Resources.RuntimeString.strSalvaAntesAbrir, My.Resources.RuntimeString.strAviso, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
                 Salva(False)
             End If
-        Else
-            Vars.ProblemaSMAP = New SmapBase
-            Vars.ProblemaSMAP.CriaNovo()
-            CarregaDados()
-            Vars.ProblemaSMAP.Alterado = False
-            Me.Text = "SMap.Net, V. " & Application.ProductVersion
-
         End If
+        Vars.ProblemaSMAP = New SmapBase
+        Vars.ProblemaSMAP.CriaNovo()
+        CarregaDados()
+        Vars.ProblemaSMAP.Alterado = False
+        Me.Text = "SMap.Net, V. " & Application.ProductVersion
 
     End Sub
 

@@ -1,0 +1,9 @@
+using System;
+
+namespace EA.Net
+{
+    [Serializable]
+    public class Util
+    {
+    }
+}

@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests (net48, on Mono).
+set -euo pipefail
+cd "$(dirname "$0")"
+export MONO_IOMAP=all
+dotnet build 001_EANet/example/Example.csproj -nologo -v q
+dotnet build 001_EANet/tests/EANet.Tests.csproj -nologo -v q
+dotnet build 002_SMapNet/tests/SMapNet.Tests.vbproj -nologo -v q
+packages="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')"
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+mono "$runner" 001_EANet/tests/bin/Debug/net48/EANet.Tests.dll
+if [ -n "${DISPLAY:-}" ]; then
+  mono "$runner" 002_SMapNet/tests/bin/Debug/net48/SMapNet.Tests.dll -parallel none
+else
+  xvfb-run -a mono "$runner" 002_SMapNet/tests/bin/Debug/net48/SMapNet.Tests.dll -parallel none
+fi
