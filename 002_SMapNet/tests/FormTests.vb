@@ -1,0 +1,113 @@
+Imports System.Threading
+Imports SMap.Net
+
+''' <summary>
+''' The jobs done through the forms; they need a display (Xvfb).
+''' </summary>
+Public Class FormTests
+
+    <Fact>
+    Public Sub DadosGuardaAMediaDaVazaoObservada()
+        Projeto.Novo(Vars.eTipoModelo.Mensal, 3)
+        ComForm(Of frmDados)(
+            Sub(frm)
+                frm.gridVazaoObservada_Sheet1.Cells(0, 1).Value = 2
+                frm.gridVazaoObservada_Sheet1.Cells(1, 1).Value = 4
+                frm.gridVazaoObservada_Sheet1.Cells(2, 1).Value = 6
+                frm.gridPrecipitacao_Sheet1.Cells(1, 1).Value = 25
+                frm.botOk.PerformClick()
+            End Sub)
+        Assert.Equal(New Double() {2, 4, 6}, Vars.ProblemaSMAP.VazaoObservada.ToArray())
+        Assert.Equal(25, Vars.ProblemaSMAP.Precipitacao(1))
+        Assert.Equal(4, Vars.ProblemaSMAP.VazaoMediaObservada)
+
+        ' A further OK on the same data keeps the same mean
+        ComForm(Of frmDados)(Sub(frm) frm.botOk.PerformClick())
+        Assert.Equal(4, Vars.ProblemaSMAP.VazaoMediaObservada)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigGuardaEMostraAEstrategiaDE()
+        Projeto.Novo(Vars.eTipoModelo.Diario)
+        ComForm(Of frmConfig)(
+            Sub(frm)
+                Dim cbo = Controle(Of ComboBox)(frm, "cboEstrategiaDE")
+                Assert.Equal(0, cbo.SelectedIndex)
+                cbo.SelectedIndex = 7
+                Controle(Of Button)(frm, "botOk").PerformClick()
+            End Sub)
+        Assert.Equal(EA.Net.Vars.eEstrategiaDE.DE_best_2_exp, Vars.ProblemaSMAP.DeConfig.Estrategia)
+        ComForm(Of frmConfig)(Sub(frm) Assert.Equal(7, Controle(Of ComboBox)(frm, "cboEstrategiaDE").SelectedIndex))
+    End Sub
+
+    <Fact>
+    Public Sub LimitesGuardaOsValoresEditados()
+        Projeto.Novo(Vars.eTipoModelo.Diario)
+        ComForm(Of frmLimites)(
+            Sub(frm)
+                Assert.Equal(200.0, CDbl(frm.gridLimites_Sheet1.Cells(0, 1).Value))
+                frm.gridLimites_Sheet1.Cells(0, 1).Value = 300
+                frm.gridLimites_Sheet1.Cells(6, 2).Value = 45
+                Controle(Of Button)(frm, "botOk").PerformClick()
+            End Sub)
+        Assert.Equal(300, Vars.ProblemaSMAP.MinSaturacao)
+        Assert.Equal(10000, Vars.ProblemaSMAP.MaxSaturacao)
+        Assert.Equal(45, Vars.ProblemaSMAP.MaxTC)
+    End Sub
+
+    <Fact>
+    Public Sub InicioGuardaAData()
+        Projeto.Novo(Vars.eTipoModelo.Horario).Alterado = False
+        ComForm(Of frmInicio)(
+            Sub(frm)
+                frm.txtAno.Value = 2001
+                frm.txtMes.Value = 3
+                frm.txtDia.Value = 4
+                frm.txtHora.Value = 5
+                frm.botOk.PerformClick()
+            End Sub)
+        Assert.Equal(New Date(2001, 3, 4, 5, 0, 0), Vars.ProblemaSMAP.DataInicio)
+        Assert.True(Vars.ProblemaSMAP.Alterado)
+    End Sub
+
+    <Fact>
+    Public Sub JanelaPrincipalCalculaEMostraAsEstatisticas()
+        Vars.ProblemaSMAP = Nothing
+        Dim cultura = Thread.CurrentThread.CurrentUICulture
+        Try
+            ComForm(Of frmSmap)(
+                Sub(frm)
+                    Assert.False(Vars.ProblemaSMAP.Alterado)
+                    Vars.ProblemaSMAP.Precipitacao(1) = 50
+                    Vars.ProblemaSMAP.VazaoObservada = Enumerable.Repeat(2.0, 24).ToList()
+                    Vars.ProblemaSMAP.VazaoMediaObservada = 2
+                    Vars.ProblemaSMAP.TipoFO = Vars.eTipoFO.SAR
+                    Controle(Of Button)(frm, "botCalcula").PerformClick()
+                    Assert.Equal(Vars.ProblemaSMAP.EscoamentoBasicoInicial, Vars.ProblemaSMAP.VazaoCalculada(0), 9)
+                    Assert.Equal(Vars.ProblemaSMAP.PEPF, CDbl(frm.gridStatistics_Sheet1.Cells(0, 1).Value))
+                    Assert.Equal(Vars.ProblemaSMAP.SAR.ToString("F5"), frm.txtSAR.Text)
+
+                    ' The language button rebuilds the window in the other language
+                    Dim textoAntes = Controle(Of Button)(frm, "botCalcula").Text
+                    frm.botLingua.PerformClick()
+                    Assert.NotEqual(textoAntes, Controle(Of Button)(frm, "botCalcula").Text)
+                    frm.botLingua.PerformClick()
+                    Assert.Equal(textoAntes, Controle(Of Button)(frm, "botCalcula").Text)
+                End Sub)
+        Finally
+            Thread.CurrentThread.CurrentUICulture = cultura
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GraficosDeResultadoMostramACalibracao()
+        Dim smap = Projeto.Novo(Vars.eTipoModelo.Mensal)
+        smap.FOList = New List(Of Double) From {5, 3, 2}
+        ComForm(Of frmResultadoGraficos)(
+            Sub(frm)
+                Assert.Equal(3, frm.gridFO_Sheet1.RowCount)
+                Assert.Equal(24, frm.gridFlows_Sheet1.RowCount)
+                Assert.Equal(8, frm.lstVariaveis.Items.Count)
+            End Sub)
+    End Sub
+End Class

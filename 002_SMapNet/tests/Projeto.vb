@@ -1,0 +1,36 @@
+Imports SMap.Net
+
+''' <summary>
+''' A new project as the program makes it, for the given time step.
+''' </summary>
+Friend Module Projeto
+    Friend Function Novo(tipo As Vars.eTipoModelo, Optional numeroPeriodos As Integer = 24) As SmapBase
+        Vars.ProblemaSMAP = New SmapBase()
+        Vars.ProblemaSMAP.TipoModelo = tipo
+        Vars.ProblemaSMAP.CriaNovo()
+        Vars.AlteraNumeroPeriodos(numeroPeriodos, Vars.ProblemaSMAP)
+        Return Vars.ProblemaSMAP
+    End Function
+
+    ''' <summary>
+    ''' A control of the form by its name, where the form keeps it private.
+    ''' </summary>
+    Friend Function Controle(Of T As Control)(frm As Form, nome As String) As T
+        Return CType(frm.Controls.Find(nome, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Shows the form, runs the action on it and closes it.
+    ''' </summary>
+    Friend Sub ComForm(Of T As {Form, New})(acao As Action(Of T))
+        Dim frm As New T()
+        frm.Show()
+        Application.DoEvents()
+        Try
+            acao(frm)
+        Finally
+            If Not frm.IsDisposed Then frm.Close()
+            Application.DoEvents()
+        End Try
+    End Sub
+End Module
