@@ -258,6 +258,7 @@ namespace FarPoint.Win.Spread
         {
             SetStyle(ControlStyles.SupportsTransparentBackColor, true);
             Sheets = new SheetViewCollection(this);
+            grid.RowTemplate.Height = 20;
             Controls.Add(grid);
             Controls.Add(tabs);
             grid.CellValueNeeded += (s, e) => { if (shown != null) e.Value = shown.Cells[e.RowIndex, e.ColumnIndex].Text; };
@@ -328,6 +329,11 @@ namespace FarPoint.Win.Spread
             grid.RowHeadersVisible = s.RowHeader.Visible;
             int rows = s.ColumnCount == 0 ? 0 : s.RowCount;
             if (grid.RowCount != rows) grid.RowCount = rows;
+            for (int r = 0; r < rows; r++)
+            {
+                int h = (int)(s.Rows.Peek(r)?.Height ?? 0);
+                if (h > 0 && grid.Rows[r].Height != h) grid.Rows[r].Height = h;
+            }
             grid.Invalidate();
         }
     }
