@@ -62,15 +62,21 @@ namespace EA.Net.Tests
             AssertMinimo(de.vMelhor, 1e-2);
         }
 
-        [Fact]
-        public void GAFindsTheMinimumAndFillsFOlist()
+        static GA NovoGA(FuncaoObjetivoPenalidade funcao)
         {
             GA ga = new GA();
             ga.XLower = XLower;
             ga.XUpper = XUpper;
             ga.GAConfig = new GAConfig();
             ga.GAConfig.NumberVars = 2;
-            ga.GAConfig.CalculaFO = delegate (double[] x, ref double penalty) { return Funcao(x); };
+            ga.GAConfig.CalculaFO = funcao;
+            return ga;
+        }
+
+        [Fact]
+        public void GAFindsTheMinimumAndFillsFOlist()
+        {
+            GA ga = NovoGA(delegate (double[] x, ref double penalty) { return Funcao(x); });
             ga.Optimize();
             AssertMinimo(ga.BestEver.X, 1e-2);
             Assert.Equal(ga.GAConfig.MaxGEN, ga.FOlist.Count);
@@ -79,18 +85,13 @@ namespace EA.Net.Tests
         [Fact]
         public void GAReturnsAFeasiblePointWhenThePenaltyExcludesTheMinimum()
         {
-            GA ga = new GA();
-            ga.XLower = XLower;
-            ga.XUpper = XUpper;
-            ga.GAConfig = new GAConfig();
-            ga.GAConfig.NumberVars = 2;
-            ga.GAConfig.NumberConst = 1;
             // Feasible only where x <= -1, so (1, -2) is excluded and the best is (-1, -2)
-            ga.GAConfig.CalculaFO = delegate (double[] x, ref double penalty)
+            GA ga = NovoGA(delegate (double[] x, ref double penalty)
             {
                 penalty = Math.Max(0, x[0] + 1);
                 return Funcao(x);
-            };
+            });
+            ga.GAConfig.NumberConst = 1;
             ga.Optimize();
             Assert.True(ga.BestEver.X[0] <= -1);
             Assert.Equal(0, ga.BestEver.Penalty);
