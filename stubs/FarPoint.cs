@@ -210,8 +210,10 @@ namespace FarPoint.Win.Spread
         {
             double d;
             if (string.IsNullOrEmpty(text)) return null;
-            bool numeric = NumberType(cell) != null || (cell.value != null && !(cell.value is string) && cell.value is IConvertible);
-            return numeric && double.TryParse(text, NumberStyles.Any, CultureInfo.CurrentCulture, out d) ? d : (object)text;
+            bool number = NumberType(cell) != null;
+            bool numeric = number || (cell.value != null && !(cell.value is string) && cell.value is IConvertible);
+            if (numeric && double.TryParse(text, NumberStyles.Any, CultureInfo.CurrentCulture, out d)) return d;
+            return number ? cell.value : text; // a number cell refuses text that is not a number and keeps its value
         }
 
         static bool TryDouble(object v, out double d)
