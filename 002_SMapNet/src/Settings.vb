@@ -23,24 +23,18 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8080/SMapNet/manifest.xml")>
-        Public Property RemoteManifest() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8080/SMapNet/manifest.xml")>
+        Public ReadOnly Property RemoteManifest() As String
             Get
                 Return CType(Me("RemoteManifest"), String)
             End Get
-            Set(ByVal value As String)
-                Me("RemoteManifest") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("True")>
-        Public Property AutoCheckForUpdate() As Boolean
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("True")>
+        Public ReadOnly Property AutoCheckForUpdate() As Boolean
             Get
                 Return CType(Me("AutoCheckForUpdate"), Boolean)
             End Get
-            Set(ByVal value As Boolean)
-                Me("AutoCheckForUpdate") = value
-            End Set
         End Property
     End Class
 
