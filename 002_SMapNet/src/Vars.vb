@@ -160,9 +160,7 @@ Public Module Vars
                 Case eTipoModelo.Diario ' "Diário"
                     smap.ListaPeriodos.Add(smap.DataInicio.AddDays(p).ToString("dd/MM/yy"))
                 Case eTipoModelo.Horario '"Hora"
-                    ' hh is the 12-hour clock with no AM/PM, so 01:00 and 13:00 give the same
-                    ' text.
-                    smap.ListaPeriodos.Add(smap.DataInicio.AddHours(p).ToString("hh:mm dd/MM"))
+                    smap.ListaPeriodos.Add(smap.DataInicio.AddHours(p).ToString("HH:mm dd/MM"))
                 Case eTipoModelo.Mensal '"Mensal"
                     smap.ListaPeriodos.Add(smap.DataInicio.AddMonths(p).ToString("MM/yy"))
             End Select
@@ -227,7 +225,7 @@ Public Module Vars
                 Case eTipoModelo.Diario ' "Diário"
                     ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddDays(p).ToString("dd/MM/yy"))
                 Case eTipoModelo.Horario '"Hora"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("hh:mm dd/MM"))
+                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("HH:mm dd/MM"))
                 Case eTipoModelo.Mensal '"Mensal"
                     ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddMonths(p).ToString("MM/yy"))
             End Select
@@ -253,7 +251,7 @@ Public Module Vars
                 Case eTipoModelo.Diario ' "Diário"
                     ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddDays(p).ToString("dd/MM/yy"))
                 Case eTipoModelo.Horario '"Hora"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("hh:mm dd/MM"))
+                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("HH:mm dd/MM"))
                 Case eTipoModelo.Mensal '"Mensal"
                     ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddMonths(p).ToString("MM/yy"))
             End Select

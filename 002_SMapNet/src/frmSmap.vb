@@ -415,9 +415,10 @@ Partial Public Class frmSmap
 
     Private Sub chkSaturacao_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSaturacao.CheckedChanged
         ' The guard is needed because CheckedChanged also fires while InitializeComponent sets the
-        ' designer defaults, and on first load that happens before any project exists. The same
-        ' guard appears in the other check handlers.
-        If Vars.ProblemaSMAP Is Nothing Then
+        ' designer defaults: on first load that happens before any project exists, and on a
+        ' language switch (FlagMudou) the project's own flags stay as they are. The same guard
+        ' appears in the other check handlers.
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaSaturacao = chkSaturacao.Checked
@@ -425,42 +426,42 @@ Partial Public Class frmSmap
     End Sub
 
     Private Sub chkPes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPes.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaPes = chkPes.Checked
     End Sub
 
     Private Sub chkCrec_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCrec.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaCrec = chkCrec.Checked
     End Sub
 
     Private Sub chkKkt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkKkt.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaKkt = chkKkt.Checked
     End Sub
 
     Private Sub chkK2t_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkK2t.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaK2t = chkK2t.Checked
     End Sub
 
     Private Sub chkTC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTC.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaTC = chkTC.Checked
     End Sub
 
     Private Sub chkEcoef_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkECoef.CheckedChanged
-        If Vars.ProblemaSMAP Is Nothing Then
+        If Vars.ProblemaSMAP Is Nothing OrElse FlagMudou Then
             Exit Sub
         End If
         Vars.ProblemaSMAP.FlagUsaECoef = chkECoef.Checked

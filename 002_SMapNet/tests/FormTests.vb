@@ -1,4 +1,3 @@
-Imports System.Threading
 Imports SMap.Net
 
 ''' <summary>
@@ -72,31 +71,40 @@ Public Class FormTests
 
     <Fact>
     Public Sub JanelaPrincipalCalculaEMostraAsEstatisticas()
-        Vars.ProblemaSMAP = Nothing
-        Dim cultura = Thread.CurrentThread.CurrentUICulture
-        Try
-            ComForm(Of frmSmap)(
-                Sub(frm)
-                    Assert.False(Vars.ProblemaSMAP.Alterado)
-                    Vars.ProblemaSMAP.Precipitacao(1) = 50
-                    Vars.ProblemaSMAP.VazaoObservada = Enumerable.Repeat(2.0, 24).ToList()
-                    Vars.ProblemaSMAP.VazaoMediaObservada = 2
-                    Vars.ProblemaSMAP.TipoFO = Vars.eTipoFO.SAR
-                    Controle(Of Button)(frm, "botCalcula").PerformClick()
-                    Assert.Equal(Vars.ProblemaSMAP.EscoamentoBasicoInicial, Vars.ProblemaSMAP.VazaoCalculada(0), 9)
-                    Assert.Equal(Vars.ProblemaSMAP.PEPF, CDbl(frm.gridStatistics_Sheet1.Cells(0, 1).Value))
-                    Assert.Equal(Vars.ProblemaSMAP.SAR.ToString("F5"), frm.txtSAR.Text)
+        ComJanelaPrincipal(
+            Sub(frm)
+                Assert.False(Vars.ProblemaSMAP.Alterado)
+                Vars.ProblemaSMAP.Precipitacao(1) = 50
+                Vars.ProblemaSMAP.VazaoObservada = Enumerable.Repeat(2.0, 24).ToList()
+                Vars.ProblemaSMAP.VazaoMediaObservada = 2
+                Vars.ProblemaSMAP.TipoFO = Vars.eTipoFO.SAR
+                Controle(Of Button)(frm, "botCalcula").PerformClick()
+                Assert.Equal(Vars.ProblemaSMAP.EscoamentoBasicoInicial, Vars.ProblemaSMAP.VazaoCalculada(0), 9)
+                Assert.Equal(Vars.ProblemaSMAP.PEPF, CDbl(frm.gridStatistics_Sheet1.Cells(0, 1).Value))
+                Assert.Equal(Vars.ProblemaSMAP.SAR.ToString("F5"), frm.txtSAR.Text)
+            End Sub)
+    End Sub
 
+    <Fact>
+    Public Sub TrocaDeIdiomaMantemOsParametrosMarcados()
+        Dim marcados = {"chkSaturacao", "chkCrec", "chkKkt"}
+        ComJanelaPrincipal(
+            Sub(frm)
+                For Each nome In {"chkSaturacao", "chkPes", "chkCrec", "chkECoef", "chkKkt", "chkK2t", "chkTC"}
+                    Controle(Of CheckBox)(frm, nome).Checked = marcados.Contains(nome)
+                Next
+                Dim textoAntes = Controle(Of Button)(frm, "botCalcula").Text
+                For Each idioma In {"outro", "de volta"}
                     ' The language button rebuilds the window in the other language
-                    Dim textoAntes = Controle(Of Button)(frm, "botCalcula").Text
                     frm.botLingua.PerformClick()
-                    Assert.NotEqual(textoAntes, Controle(Of Button)(frm, "botCalcula").Text)
-                    frm.botLingua.PerformClick()
-                    Assert.Equal(textoAntes, Controle(Of Button)(frm, "botCalcula").Text)
-                End Sub)
-        Finally
-            Thread.CurrentThread.CurrentUICulture = cultura
-        End Try
+                    Assert.Equal(idioma = "de volta", textoAntes = Controle(Of Button)(frm, "botCalcula").Text)
+                    Dim p = Vars.ProblemaSMAP
+                    Assert.Equal({True, False, True, False, True, False, False},
+                                 {p.FlagUsaSaturacao, p.FlagUsaPes, p.FlagUsaCrec, p.FlagUsaECoef, p.FlagUsaKkt, p.FlagUsaK2t, p.FlagUsaTC})
+                    Assert.True(Controle(Of CheckBox)(frm, "chkKkt").Checked)
+                    Assert.False(Controle(Of CheckBox)(frm, "chkPes").Checked)
+                Next
+            End Sub)
     End Sub
 
     <Fact>

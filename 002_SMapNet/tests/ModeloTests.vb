@@ -88,6 +88,14 @@ Public Class ModeloTests
     End Sub
 
     <Fact>
+    Public Sub PeriodosHorariosSeguemORelogioDe24Horas()
+        Dim smap = Projeto.Novo(Vars.eTipoModelo.Horario, 30)
+        Assert.Equal("00:00 01/01", smap.ListaPeriodos(0))
+        Assert.Equal("13:00 01/01", smap.ListaPeriodos(13))
+        Assert.Equal("05:00 02/01", smap.ListaPeriodos(29))
+    End Sub
+
+    <Fact>
     Public Sub AlterarONumeroDePeriodosRedimensionaTodasAsSeries()
         Dim smap = Projeto.Novo(Vars.eTipoModelo.Horario, 24)
         smap.Precipitacao(0) = 7

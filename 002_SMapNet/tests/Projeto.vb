@@ -33,4 +33,18 @@ Friend Module Projeto
             Application.DoEvents()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Opens the main window as the program starts it, with no project yet, and puts the
+    ''' language back afterwards.
+    ''' </summary>
+    Friend Sub ComJanelaPrincipal(acao As Action(Of frmSmap))
+        Vars.ProblemaSMAP = Nothing
+        Dim cultura = Threading.Thread.CurrentThread.CurrentUICulture
+        Try
+            ComForm(acao)
+        Finally
+            Threading.Thread.CurrentThread.CurrentUICulture = cultura
+        End Try
+    End Sub
 End Module
