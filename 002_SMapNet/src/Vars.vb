@@ -219,17 +219,7 @@ Public Module Vars
         DtResultante.Columns.Add("Periodo")
         DtResultante.Columns.Add("Valor")
 
-        ProblemaSMAP.ListaPeriodos = New List(Of String)
-        For p = 0 To ProblemaSMAP.NumeroPeriodos - 1
-            Select Case ProblemaSMAP.TipoModelo
-                Case eTipoModelo.Diario ' "Diário"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddDays(p).ToString("dd/MM/yy"))
-                Case eTipoModelo.Horario '"Hora"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("HH:mm dd/MM"))
-                Case eTipoModelo.Mensal '"Mensal"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddMonths(p).ToString("MM/yy"))
-            End Select
-        Next
+        AtualicaListaPeridos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
 
         For i = 0 To ProblemaSMAP.NumeroPeriodos - 1
             DtResultante.Rows.Add(DtResultante.NewRow)
@@ -245,17 +235,7 @@ Public Module Vars
         DtResultante.Columns.Add("Valor1")
         DtResultante.Columns.Add("Valor2")
 
-        ProblemaSMAP.ListaPeriodos = New List(Of String)
-        For p = 0 To ProblemaSMAP.NumeroPeriodos - 1
-            Select Case ProblemaSMAP.TipoModelo
-                Case eTipoModelo.Diario ' "Diário"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddDays(p).ToString("dd/MM/yy"))
-                Case eTipoModelo.Horario '"Hora"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddHours(p).ToString("HH:mm dd/MM"))
-                Case eTipoModelo.Mensal '"Mensal"
-                    ProblemaSMAP.ListaPeriodos.Add(ProblemaSMAP.DataInicio.AddMonths(p).ToString("MM/yy"))
-            End Select
-        Next
+        AtualicaListaPeridos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
 
         ' The row count follows Lista1, so Lista1 may not exceed NumeroPeriodos, and Lista2 needs
         ' at least as many entries as Lista1.
