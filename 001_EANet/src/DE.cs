@@ -95,6 +95,8 @@ namespace EA.Net
             {
                 this._DEConfig.NP = 20 * this._NVars;    
             }
+            // Each trial draws five partners distinct from the target and from each other
+            this._DEConfig.NP = Math.Max(this._DEConfig.NP, 6);
 
             vMelhor = new double[_NVars];
             indNew = new double[_NVars];
@@ -160,7 +162,7 @@ namespace EA.Net
 					}  while ((r5 == Cio) || ((r5 == r4) || ((r5 == r3) || ((r5 == r2) || (r5 == r1)))));
                     //*************************************************
                     indNew = (double[])pop[Cio].Clone();
-                    r1a = (int)(RND.rndDouble() * (NVars - 1));
+                    r1a = (int)(RND.rndDouble() * NVars);
                     
                     if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_best_1_bin)
                     {
@@ -213,7 +215,7 @@ namespace EA.Net
                         {
                             if (RND.rndDouble() < DEConfig.CR | m == NVars - 1)
                             {
-                                indNew[m] = pop[r5][m] + DEConfig.F * (pop[r2][m] + pop[r1][m] - pop[r3][m] - pop[r4][m]);
+                                indNew[r1a] = pop[r5][r1a] + DEConfig.F * (pop[r2][r1a] + pop[r1][r1a] - pop[r3][r1a] - pop[r4][r1a]);
                             }
                             else
                             {
@@ -229,13 +231,14 @@ namespace EA.Net
                         {
                             if (RND.rndDouble() < DEConfig.CR | m == NVars - 1)
                             {
-                                indNew[m] = indNew[m] + DEConfig.F * (vMelhor[m] - indNew[m]) +
-                                          DEConfig.F * (pop[r1][m] - pop[r2][m]) ;
+                                indNew[r1a] = indNew[r1a] + DEConfig.F * (vMelhor[r1a] - indNew[r1a]) +
+                                          DEConfig.F * (pop[r1][r1a] - pop[r2][r1a]) ;
                             }
                             else
                             {
-                                indNew[m] = pop[Cio][m];
+                                indNew[r1a] = pop[Cio][r1a];
                             }
+                            r1a = (r1a + 1) % NVars;
                         }
                     } // Estragegia rand_tobest_1_bin
                     else if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_rand_1_exp)
@@ -329,7 +332,7 @@ namespace EA.Net
 
                 /* Update Best Metrics & insert into graphs*/
                 FFcounter = -1;
-                for (int k = 1; k <= this._DEConfig.NP - 1; k++)
+                for (int k = 0; k <= this._DEConfig.NP - 1; k++)
                 {
                     if (popold3D[k] < tmpF)
                     {

@@ -92,7 +92,8 @@ namespace EA.Net
             this.n_distribution_m = this._GAConfig.IndexDistribuitionMut;
             this.NumVars = this._GAConfig.NumberVars;
             this.NumConst = this._GAConfig.NumberConst;
-            this.MaxPopSize = this._GAConfig.PopSize;
+            this.MaxPopSize = this._GAConfig.PopSize + this._GAConfig.PopSize % 2; //children are bred in pairs
+            this.CriticalSize = this.MaxPopSize / 4;
             this.MaxGen = this._GAConfig.MaxGEN;
             BestEver = new Genoma();            
             CurrentBest = new Genoma();
@@ -665,7 +666,7 @@ namespace EA.Net
         /// <returns></returns>
         private int rnd(int low, int high)
         {
-            return (int)(rnd1.Next(low, high));
+            return (int)(rnd1.Next(low, high + 1));
         }
         #endregion Process of Selection and Reproduction
     }

@@ -12,7 +12,7 @@ namespace EA.Net
         public int NumberVars { get; set; }
         public int NumberConst { get; set; }
         /// <summary>
-        /// GA breeds in pairs, so the size is even
+        /// GA breeds in pairs, so an odd size is rounded up to the next even one
         /// </summary>
         public int PopSize { get; set; } = 50;
         public bool FlagAutoPopSize { get; set; } = false;

@@ -1,4 +1,6 @@
 using System;
+using System.Collections.Generic;
+using System.Linq;
 using EA.Net;
 using Xunit;
 
@@ -62,6 +64,33 @@ namespace EA.Net.Tests
             AssertMinimo(de.vMelhor, 1e-2);
         }
 
+        // With CR = 0 a trial changes only the one position the strategy forces, so that position
+        // must reach every variable
+        [Theory]
+        [InlineData(Vars.eEstrategiaDE.DE_rand_2_bin)]
+        [InlineData(Vars.eEstrategiaDE.DE_rand_to_best_1_bin)]
+        [InlineData(Vars.eEstrategiaDE.DE_rand_1_exp)]
+        public void DEStrategiesReachEveryVariableWithCrossoverZero(Vars.eEstrategiaDE estrategia)
+        {
+            DE de = NovoDE(estrategia);
+            de.DEConfig.CR = 0;
+            de.Optimize();
+            AssertMinimo(de.vMelhor, 1e-2);
+        }
+
+        [Fact]
+        public void DEFOlistHoldsTheBestValueFoundByEachGeneration()
+        {
+            // In a small population the first individual often makes the generation's best
+            List<double> valores = new List<double>();
+            DE de = NovoDE(new DEConfig().Estrategia);
+            de.DEConfig.NP = 6;
+            de.DEConfig.CalculaFO = x => { valores.Add(Funcao(x)); return valores[valores.Count - 1]; };
+            de.Optimize();
+            for (int g = 0; g < de.FOlist.Count; g++)
+                Assert.Equal(valores.Take((g + 2) * 6).Min(), de.FOlist[g]);
+        }
+
         static GA NovoGA(FuncaoObjetivoPenalidade funcao)
         {
             GA ga = new GA();
@@ -77,9 +106,19 @@ namespace EA.Net.Tests
         public void GAFindsTheMinimumAndFillsFOlist()
         {
             GA ga = NovoGA(delegate (double[] x, ref double penalty) { return Funcao(x); });
+            ga.GAConfig.PopSize = 49; // children are bred in pairs
             ga.Optimize();
             AssertMinimo(ga.BestEver.X, 1e-2);
             Assert.Equal(ga.GAConfig.MaxGEN, ga.FOlist.Count);
+        }
+
+        [Fact]
+        public void GATournamentComparesFeasiblePointsBeyondTheSharingDistance()
+        {
+            GA ga = NovoGA(delegate (double[] x, ref double penalty) { return Funcao(x); });
+            ga.GAConfig.SharingDistance = 0.1;
+            ga.Optimize();
+            AssertMinimo(ga.BestEver.X, 1e-3);
         }
 
         [Fact]
