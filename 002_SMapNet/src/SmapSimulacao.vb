@@ -186,7 +186,7 @@ Public Class SmapSimulacao
             Vars.ProblemaSMAP.Ec(J) = Er0 * (1 - ktI)
             Vars.ProblemaSMAP.Rsub(J) = Qb0 - Vars.ProblemaSMAP.Eb(J) + Vars.ProblemaSMAP.Rec(J)
             Vars.ProblemaSMAP.Rsup(J) = Qs0 - Vars.ProblemaSMAP.Ed(J) + Vars.ProblemaSMAP.Es(J)
-            Vars.ProblemaSMAP.Rc(J) = Er0 - Vars.ProblemaSMAP.Ec(J)
+            Vars.ProblemaSMAP.Rc(J) = Er0 - Vars.ProblemaSMAP.Ec(J) + Vars.ProblemaSMAP.Ed(J)
             ' Base-flow component only, kept apart from the total flow.
             Vars.ProblemaSMAP.VazaoBase(J) = Vars.ProblemaSMAP.Eb(J) * Vars.ProblemaSMAP.AreaDrenagem / 3.6
             Vars.ProblemaSMAP.VazaoCalculada(J) = (Vars.ProblemaSMAP.Eb(J) + Vars.ProblemaSMAP.Ec(J)) * Vars.ProblemaSMAP.AreaDrenagem / 3.6

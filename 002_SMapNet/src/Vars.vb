@@ -68,7 +68,8 @@ Public Module Vars
         Smap.Alterado = False
 
         Try
-            Dim output As TextWriter = New StreamWriter(Caminho)
+            str = New FileStream(Caminho, FileMode.Create)
+            Dim output As TextWriter = New StreamWriter(str)
 
             ' CalculaFO is cleared on this object before serializing, and it stays cleared after a
             ' successful save.
@@ -92,7 +93,8 @@ Public Module Vars
                 Throw New Exception("Arquivo " & Caminho & " não existe.")
 
             Else
-                Dim objReader As New StreamReader(Caminho)
+                str = New FileStream(Caminho, FileMode.Open, FileAccess.Read)
+                Dim objReader As New StreamReader(str)
                 Dim texto = objReader.ReadToEnd()
                 Smap = Nothing
                 Smap = JsonConvert.DeserializeObject(Of SmapBase)(texto)
@@ -309,8 +311,8 @@ Public Module Vars
 
     ''' <summary>
     ''' x holds only the enabled parameters, packed in a fixed order. Daily and hourly use
-    ''' Saturacao, Crec, ECoef, Kkt, K2t. Monthly uses Saturacao, Pes, Crec, ECoef, Kkt. The
-    ''' optimizer's bounds must follow the same order and length.
+    ''' Saturacao, Crec, ECoef, Kkt, K2t, and hourly adds TC. Monthly uses Saturacao, Pes, Crec,
+    ''' ECoef, Kkt. The optimizer's bounds must follow the same order and length.
     ''' </summary>
     Public Function CalculaFO(x As Double(), ByRef pen As Double) As Double
         Select Case ProblemaSMAP.TipoModelo
@@ -358,6 +360,10 @@ Public Module Vars
                 End If
                 If ProblemaSMAP.FlagUsaK2t Then
                     ProblemaSMAP.K2t = x(i)
+                    i += 1
+                End If
+                If ProblemaSMAP.FlagUsaTC Then
+                    ProblemaSMAP.TC = x(i)
                     i += 1
                 End If
                 SmapSim.SMAPHorario()

@@ -2,8 +2,9 @@ Public Class frmDadosPrecipitacao
 
     Private Sub frmDados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Must lie within the designer range of 1 to 10, or the assignment throws.
-        txtNumberGages.Value = Vars.ProblemaSMAP.NumeroPeriodos
+        ' Must lie within the designer range of 1 to 10, or the assignment throws. A project with
+        ' no gauge list has the one precipitation series.
+        txtNumberGages.Value = Math.Max(Vars.ProblemaSMAP.NumeroPostosPlu, 1)
 
         ' These names bind the columns, since auto cell types and headings are off.
         gridPrecipitacao_Coefs.Columns(0).DataField = "Periodo"
@@ -20,7 +21,7 @@ Public Class frmDadosPrecipitacao
             Vars.ProblemaSMAP.Precipitacao(i) = CDbl(gridPrecipitacao_Coefs.Cells(i, 1).Value)
         Next
 
-        Vars.ProblemaSMAP.VazaoMediaObservada /= Vars.ProblemaSMAP.VazaoObservada.Count
+        Vars.ProblemaSMAP.VazaoMediaObservada = Vars.ProblemaSMAP.VazaoObservada.Sum() / Vars.ProblemaSMAP.VazaoObservada.Count
         Me.Close()
 
     End Sub

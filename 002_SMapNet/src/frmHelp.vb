@@ -22,6 +22,7 @@ Public Class frmHelp
             strArquivo = My.Computer.FileSystem.SpecialDirectories.Temp
             ' FileMode.Create overwrites a file an earlier click left under the same number.
             Dim arquivo As New FileStream(strArquivo & "\" & nomeArqTemp, FileMode.Create)
+            arquivo.Close()
             Dim processo As New System.Diagnostics.Process()
             processo.StartInfo.CreateNoWindow = False
             processo.StartInfo.WindowStyle = ProcessWindowStyle.Normal
@@ -32,11 +33,14 @@ Public Class frmHelp
             processo.Start()
 
         Catch ex As Win32Exception
-            ' Only native error 1155 shows the no-reader warning; every other failure is ignored.
+            ' Native error 1155 shows the no-reader warning; every other failure shows its message.
             If ex.NativeErrorCode = 1155 Then
                 MessageBox.Show(My.Resources.RuntimeString.strPDFNaoINstalado, My.Resources.RuntimeString.strAviso, MessageBoxButtons.OK, MessageBoxIcon.Question)
+            Else
+                MessageBox.Show(ex.Message, My.Resources.RuntimeString.strAviso, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Resources.RuntimeString.strAviso, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class

@@ -23,8 +23,8 @@ Partial Public Class frmSmap
             If MessageBox.Show(My.Resources.RuntimeString.strSalvaAntesAbrir, My.Resources.RuntimeString.strAviso, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
                 If Salva(False) Then
                     Abre()
-                    Return
                 End If
+                Return
             End If
         End If
 
@@ -209,7 +209,9 @@ Partial Public Class frmSmap
 
         If Vars.ProblemaSMAP.Alterado Then
             If MessageBox.Show(My.Resources.RuntimeString.strSalvaAntesAbrir, My.Resources.RuntimeString.strAviso, MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
-                Salva(False)
+                If Not Salva(False) Then
+                    Return
+                End If
             End If
         End If
         Vars.ProblemaSMAP = New SmapBase
@@ -880,6 +882,8 @@ Partial Public Class frmSmap
                 chkK2t.Enabled = True
                 chkTC.Enabled = True
             Case Vars.eTipoModelo.Mensal
+                txtPes.Enabled = True
+                chkPes.Enabled = True
                 tchGraficos.Axes.Right.Maximum = 2000
         End Select
 

@@ -108,6 +108,41 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub NovoEAbreSoDescartamAlteracoesSalvasOuRecusadas()
+        ComJanelaPrincipal(
+            Sub(frm)
+                Dim projeto = Vars.ProblemaSMAP
+                projeto.Alterado = True
+                For Each botao In {frm.botNovo, frm.botAbre}
+                    ' Yes to saving first, then the save dialog is cancelled: the question and
+                    ' the save dialog are all that open
+                    Assert.Equal(2, ComRespostas({DialogResult.Yes}, Sub() botao.PerformClick()))
+                    Assert.Same(projeto, Vars.ProblemaSMAP)
+                    Assert.True(projeto.Alterado)
+                Next
+                ' No to saving: New makes the new project
+                ComRespostas({DialogResult.No}, Sub() frm.botNovo.PerformClick())
+                Assert.NotSame(projeto, Vars.ProblemaSMAP)
+                Assert.False(Vars.ProblemaSMAP.Alterado)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PassoMensalLiberaOPes()
+        ComJanelaPrincipal(
+            Sub(frm)
+                Dim cbo = Controle(Of ComboBox)(frm, "cboIntervalo")
+                For Each tipo In {Vars.eTipoModelo.Diario, Vars.eTipoModelo.Mensal}
+                    ' As a choice in the list commits it
+                    cbo.SelectedIndex = tipo
+                    GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
+                    Assert.Equal(tipo = Vars.eTipoModelo.Mensal, Controle(Of CheckBox)(frm, "chkPes").Enabled)
+                    Assert.Equal(tipo = Vars.eTipoModelo.Mensal, Controle(Of Control)(frm, "txtPes").Enabled)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GraficosDeResultadoMostramACalibracao()
         Dim smap = Projeto.Novo(Vars.eTipoModelo.Mensal)
         smap.FOList = New List(Of Double) From {5, 3, 2}

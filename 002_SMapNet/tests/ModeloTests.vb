@@ -27,14 +27,27 @@ Public Class ModeloTests
         smap.Precipitacao(2) = 100
         smap.TipoFO = Vars.eTipoFO.SAR
 
-        Vars.CalculaFO(New Double() {1500, 5})
+        Vars.CalculaFO(New Double() {1500, 0})
 
         Assert.Equal(1500, smap.Saturacao)
-        Assert.Equal(5, smap.Crec)
-        ' The first period's flow is the initial base flow
+        Assert.Equal(0, smap.Crec)
+        ' The first period's flow is the initial base flow; with no recharge, the rise after the
+        ' rain is the surface runoff
         Assert.Equal(smap.EscoamentoBasicoInicial, smap.VazaoCalculada(0), 9)
         Assert.True(smap.VazaoCalculada.Skip(2).Max() > smap.VazaoCalculada(1))
         Assert.Equal(smap.VazaoCalculada.Average(), smap.VazaoMediaCalculada, 9)
+    End Sub
+
+    <Fact>
+    Public Sub ModeloHorarioRecebeOTCMarcado()
+        Dim smap = Projeto.Novo(Vars.eTipoModelo.Horario)
+        smap.FlagUsaK2t = True
+        smap.FlagUsaTC = True
+
+        Vars.CalculaFO(New Double() {3, 7})
+
+        Assert.Equal(3, smap.K2t)
+        Assert.Equal(7, smap.TC)
     End Sub
 
     <Theory>

@@ -47,4 +47,27 @@ Friend Module Projeto
             Threading.Thread.CurrentThread.CurrentUICulture = cultura
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Runs the action, answering each dialog it opens with the next of the answers, and Cancel
+    ''' once they run out. Returns the number of dialogs answered.
+    ''' </summary>
+    Friend Function ComRespostas(respostas As DialogResult(), acao As Action) As Integer
+        Dim respondidos = 0
+        Dim relogio As New Timer() With {.Interval = 100}
+        AddHandler relogio.Tick,
+            Sub()
+                For Each dialogo In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                    dialogo.DialogResult = If(respondidos < respostas.Length, respostas(respondidos), DialogResult.Cancel)
+                    respondidos += 1
+                Next
+            End Sub
+        relogio.Start()
+        Try
+            acao()
+        Finally
+            relogio.Dispose()
+        End Try
+        Return respondidos
+    End Function
 End Module
