@@ -150,11 +150,11 @@ Public Module Vars
         RedimensionaArray(smap.VazaoBase, NumeroPeriodos)
         ' Labels are built from the new count before NumeroPeriodos is stored, so both end up the
         ' same size.
-        AtualicaListaPeridos(NumeroPeriodos, smap)
+        AtualizaListaPeriodos(NumeroPeriodos, smap)
         smap.NumeroPeriodos = NumeroPeriodos
     End Sub
 
-    Public Sub AtualicaListaPeridos(NumeroPeriodos As Integer, ByVal smap As SmapBase)
+    Public Sub AtualizaListaPeriodos(NumeroPeriodos As Integer, ByVal smap As SmapBase)
         smap.ListaPeriodos = New List(Of String)
         For p As Integer = 0 To NumeroPeriodos - 1
             ' A TipoModelo outside these three adds no label, leaving the list empty.
@@ -221,7 +221,7 @@ Public Module Vars
         DtResultante.Columns.Add("Periodo")
         DtResultante.Columns.Add("Valor")
 
-        AtualicaListaPeridos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
+        AtualizaListaPeriodos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
 
         For i = 0 To ProblemaSMAP.NumeroPeriodos - 1
             DtResultante.Rows.Add(DtResultante.NewRow)
@@ -237,7 +237,7 @@ Public Module Vars
         DtResultante.Columns.Add("Valor1")
         DtResultante.Columns.Add("Valor2")
 
-        AtualicaListaPeridos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
+        AtualizaListaPeriodos(ProblemaSMAP.NumeroPeriodos, ProblemaSMAP)
 
         ' The row count follows Lista1, so Lista1 may not exceed NumeroPeriodos, and Lista2 needs
         ' at least as many entries as Lista1.

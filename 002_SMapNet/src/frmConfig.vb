@@ -1,6 +1,6 @@
 Public Class frmConfig
 
-    Private Sub frmDados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmConfig_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Each list is DropDownList and starts with no selection, so index 0 is chosen; every list
         ' must hold at least one item or this throws.
         cboEstrategiaDE.SelectedIndex = 0

@@ -1,6 +1,6 @@
 Public Class frmDadosPrecipitacao
 
-    Private Sub frmDados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDadosPrecipitacao_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Must lie within the designer range of 1 to 10, or the assignment throws. A project with
         ' no gauge list has the one precipitation series.

@@ -1,6 +1,6 @@
 Public Class frmLimites
 
-    Private Sub frmDados_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmLimites_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Row indexes must match the row labels set in the designer, row 0 Saturação through row 6
         ' TC; column 1 holds the minimum and column 2 the maximum.

@@ -11,7 +11,7 @@ Public Class frmResultadoGraficos
     Dim strVariaveis As String() = {"Groundwater recharge (mm)"}
 #End Region
 
-    Private Sub frmResultado_Load(sender As System.Object, e As EventArgs) Handles Me.Load
+    Private Sub frmResultadoGraficos_Load(sender As System.Object, e As EventArgs) Handles Me.Load
         'Grafico de Função objetivo
         tchFO.Series(0).DataSource = Vars.ProblemaSMAP.FOList
         ' FOList must hold at least one value, or this index throws. The axis runs from 90% of the

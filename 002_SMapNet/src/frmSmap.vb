@@ -32,7 +32,7 @@ Partial Public Class frmSmap
 
     End Sub
 
-    Private Sub botAlterarNmeses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botAlteraNPeriodos.Click
+    Private Sub botAlteraNPeriodos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botAlteraNPeriodos.Click
 
         ' Tag holds the button text from the previous click, and "OK" means the period count is
         ' being edited. Both branches move and resize the button by the same 74 pixels in opposite
@@ -47,7 +47,7 @@ Partial Public Class frmSmap
             Me.CancelButton = Nothing
             Me.AcceptButton = Nothing
             Vars.AlteraNumeroPeriodos(CInt(txtNPeriodos.Value), Vars.ProblemaSMAP)
-            AtualizaGridVazaoCalculdadaGrafico()
+            AtualizaGridVazaoCalculadaGrafico()
         Else
             txtNPeriodos.Enabled = True
             botAlteraNPeriodos.Text = "OK"
@@ -397,7 +397,7 @@ Partial Public Class frmSmap
         frm.ShowDialog()
         ' The period list is rebuilt and reloaded only if frmInicio marked the project as changed.
         If Vars.ProblemaSMAP.Alterado Then
-            Vars.AtualicaListaPeridos(Vars.ProblemaSMAP.NumeroPeriodos, Vars.ProblemaSMAP)
+            Vars.AtualizaListaPeriodos(Vars.ProblemaSMAP.NumeroPeriodos, Vars.ProblemaSMAP)
             CarregaDados()
         End If
 
@@ -411,7 +411,7 @@ Partial Public Class frmSmap
         ' straight to the enum. CarregaDados relies on the reverse mapping.
         Vars.ProblemaSMAP.TipoModelo = CType(cboIntervalo.SelectedIndex, Vars.eTipoModelo)
         ' A new time step changes the period list, so it is rebuilt before the form is reloaded.
-        Vars.AtualicaListaPeridos(Vars.ProblemaSMAP.NumeroPeriodos, Vars.ProblemaSMAP)
+        Vars.AtualizaListaPeriodos(Vars.ProblemaSMAP.NumeroPeriodos, Vars.ProblemaSMAP)
         CarregaDados()
     End Sub
 
@@ -470,7 +470,7 @@ Partial Public Class frmSmap
     End Sub
 
 
-    Private Sub frmSMAPM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSmap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = "SMap.Net, V. " & Application.ProductVersion
 
@@ -704,7 +704,7 @@ Partial Public Class frmSmap
         Next
     End Sub
 
-#Region "Procededimentos privados"
+#Region "Procedimentos privados"
 
     Private Sub MudaIdioma(ByVal lang As String)
         ' Re-entry guard. While the form is being rebuilt, the handlers fired by
@@ -786,7 +786,7 @@ Partial Public Class frmSmap
 
     End Sub
 
-    Private Sub AtualizaGridVazaoCalculdadaGrafico()
+    Private Sub AtualizaGridVazaoCalculadaGrafico()
         Try
             ' Series indexes 0, 1 and 2 are linQcalc, linQObs and barPrec, in the order the
             ' designer adds them. Clearing first makes each assignment a change, even when the
@@ -891,7 +891,7 @@ Partial Public Class frmSmap
         ' CalculaEstatisticas can change Alterado, so its value is kept and put back. Showing
         ' statistics alone never counts as an edit.
         Dim flagAlterado As Boolean = Vars.ProblemaSMAP.Alterado
-        AtualizaGridVazaoCalculdadaGrafico()
+        AtualizaGridVazaoCalculadaGrafico()
         If Vars.ProblemaSMAP.FOList Is Nothing Then
             botGraficos.Enabled = False
         Else
