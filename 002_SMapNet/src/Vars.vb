@@ -62,14 +62,14 @@ Public Module Vars
     ''' only if writing fails.
     ''' </summary>
     Public Sub SalvaArquivo(Caminho As String, Smap As SmapBase)
-        Dim str As FileStream = Nothing
+        Dim arquivo As FileStream = Nothing
 
         Dim EstadoSmapAlterado As Boolean = Smap.Alterado
         Smap.Alterado = False
 
         Try
-            str = New FileStream(Caminho, FileMode.Create)
-            Dim output As TextWriter = New StreamWriter(str)
+            arquivo = New FileStream(Caminho, FileMode.Create)
+            Dim output As TextWriter = New StreamWriter(arquivo)
 
             ' CalculaFO is cleared on this object before serializing, and it stays cleared after a
             ' successful save.
@@ -81,11 +81,11 @@ Public Module Vars
             Smap.Alterado = EstadoSmapAlterado
             Throw
         Finally
-            If (str IsNot Nothing) Then str.Close()
+            If (arquivo IsNot Nothing) Then arquivo.Close()
         End Try
     End Sub
     Public Function CarregaArquivo(Caminho As String) As SmapBase
-        Dim str As FileStream = Nothing
+        Dim arquivo As FileStream = Nothing
 
         Dim Smap As New SmapBase
         Try
@@ -93,10 +93,9 @@ Public Module Vars
                 Throw New Exception("Arquivo " & Caminho & " não existe.")
 
             Else
-                str = New FileStream(Caminho, FileMode.Open, FileAccess.Read)
-                Dim objReader As New StreamReader(str)
+                arquivo = New FileStream(Caminho, FileMode.Open, FileAccess.Read)
+                Dim objReader As New StreamReader(arquivo)
                 Dim texto = objReader.ReadToEnd()
-                Smap = Nothing
                 Smap = JsonConvert.DeserializeObject(Of SmapBase)(texto)
                 objReader.Close()
                 ' Text that deserializes to Nothing, such as an empty file or the literal null, is
@@ -109,10 +108,8 @@ Public Module Vars
                 AlteraNumeroPeriodos(Smap.NumeroPeriodos, Smap)
             End If
 
-        Catch ex As Exception
-            Throw
         Finally
-            If (str IsNot Nothing) Then str.Close()
+            If (arquivo IsNot Nothing) Then arquivo.Close()
         End Try
 
         Return Smap
@@ -210,7 +207,7 @@ Public Module Vars
     End Class
 #End Region
 
-#Region "XPS"
+#Region "Tabelas"
     ''' <summary>
     ''' This also rebuilds ProblemaSMAP.ListaPeriodos as a side effect. Lista must have at least
     ''' ProblemaSMAP.NumeroPeriodos entries. Columns added by name hold strings, so values are
@@ -422,7 +419,6 @@ Public Module Vars
                 Return (ProblemaSMAP.PEPF)
             Case eTipoFO.PEV
                 ProblemaSMAP.PEV = 0.0
-                ProblemaSMAP.PEV = 0
                 Dim VObs, VCalc As Double
                 VObs = 0.0
                 VCalc = 0.0
@@ -504,8 +500,6 @@ Public Module Vars
         End Select
         ' FO needs at least 2 slots, or 5 when NumberObjectives is above 2: SSR, PWRMSE, SAR,
         ' PEPF, PEV.
-        Dim numObjectives = NumberObjectives
-
         ProblemaSMAP.SSR = 0
         For i = 0 To ProblemaSMAP.NumeroPeriodos - 1
             ProblemaSMAP.SSR += ((ProblemaSMAP.VazaoCalculada(i) - ProblemaSMAP.VazaoObservada(i)) / ProblemaSMAP.VazaoCalculada(i)) ^ 2.0
@@ -520,7 +514,7 @@ Public Module Vars
         ProblemaSMAP.PWRMSE = Sqrt(ProblemaSMAP.PWRMSE)
 
         FO(1) = ProblemaSMAP.PWRMSE
-        If numObjectives > 2 Then
+        If NumberObjectives > 2 Then
             ProblemaSMAP.SAR = 0
             For i = 0 To ProblemaSMAP.NumeroPeriodos - 1
                 ProblemaSMAP.SAR += Abs(ProblemaSMAP.VazaoCalculada(i) - ProblemaSMAP.VazaoObservada(i))
@@ -574,7 +568,6 @@ Public Module Vars
         Dim SomaVObs As Double
         Dim MaxQobs As Double
         Dim SomaRRMSE As Double
-        Dim SomaPWRMSE As Double
         Dim ConversionFactor As Double
 
         Select Case ProblemaSMAP.TipoModelo
@@ -611,7 +604,6 @@ Public Module Vars
         ProblemaSMAP.PEPF = 100.0 * Abs((MaxQobs - GetMaxFromdoubleArray(ProblemaSMAP.VazaoCalculada)) / MaxQobs)
 
 
-        SomaPWRMSE = 0
         ProblemaSMAP.RPWRMSE = 0.0
         For i = 0 To ProblemaSMAP.NumeroPeriodos - 1
             ' This is PWRMSE applied to relative residuals, scaled to percent. It uses the same

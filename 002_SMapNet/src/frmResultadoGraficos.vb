@@ -17,9 +17,9 @@ Public Class frmResultadoGraficos
         ' FOList must hold at least one value, or this index throws. The axis runs from 90% of the
         ' last value to 110% of the first, which expects the objective to fall over generations:
         ' first 50 and last 20 give a range of 18 to 55.
-        tchFO.Axes.Left.Maximum = Math.Max(Math.Max(Vars.ProblemaSMAP.FOList(0), Vars.ProblemaSMAP.FOList(0)), Vars.ProblemaSMAP.FOList(0)) * 1.1
-        tchFO.Axes.Left.Minimum = Math.Max(Math.Min(Vars.ProblemaSMAP.FOList(Vars.ProblemaSMAP.FOList.Count - 1), Vars.ProblemaSMAP.FOList(Vars.ProblemaSMAP.FOList.Count - 1)), Vars.ProblemaSMAP.FOList(Vars.ProblemaSMAP.FOList.Count - 1)) * 0.9
-        tchFO.Axes.Bottom.Maximum = Math.Max(Math.Max(Vars.ProblemaSMAP.FOList.Count, Vars.ProblemaSMAP.FOList.Count), Vars.ProblemaSMAP.FOList.Count)
+        tchFO.Axes.Left.Maximum = Vars.ProblemaSMAP.FOList(0) * 1.1
+        tchFO.Axes.Left.Minimum = Vars.ProblemaSMAP.FOList(Vars.ProblemaSMAP.FOList.Count - 1) * 0.9
+        tchFO.Axes.Bottom.Maximum = Vars.ProblemaSMAP.FOList.Count
         tchFO.Refresh()
 
 

@@ -85,10 +85,10 @@ Partial Public Class frmSmap
     Private Sub botCalcula_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles botCalcula.Click
 
         Dim NumberVars As Integer
-        ' CInt of a VB Boolean True is -1, so negating each flag gives 1 for a ticked parameter
-        ' and 0 otherwise, and the sum is the number of ticked flags. With Saturacao, Crec and Kkt
-        ' ticked and the rest clear, this gives 0+0+1+0+1+1+0 = 3.
-        NumberVars = CType(-CInt(Vars.ProblemaSMAP.FlagUsaCrec), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaECoef), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaK2t), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaKkt), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaPes), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaSaturacao), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaTC), Byte)
+        ' CInt of a VB Boolean True is -1, so each ticked parameter adds -1 and the negated sum is
+        ' the number of ticked flags. With Saturacao, Crec and Kkt ticked and the rest clear, this
+        ' gives -(-1+0+0-1+0-1+0) = 3.
+        NumberVars = -(CInt(Vars.ProblemaSMAP.FlagUsaCrec) + CInt(Vars.ProblemaSMAP.FlagUsaECoef) + CInt(Vars.ProblemaSMAP.FlagUsaK2t) + CInt(Vars.ProblemaSMAP.FlagUsaKkt) + CInt(Vars.ProblemaSMAP.FlagUsaPes) + CInt(Vars.ProblemaSMAP.FlagUsaSaturacao) + CInt(Vars.ProblemaSMAP.FlagUsaTC))
 
         ' The array is sized by that count, so with no flag ticked it is an empty array (upper
         ' bound -1). The slot order below is Saturacao, Pes, Crec, ECoef, Kkt, K2t, TC, and it
@@ -242,7 +242,7 @@ Partial Public Class frmSmap
         Dim NumberVars As Integer
         ' Same flag count as in botCalcula_Click. Each entry of vlrLow and vlrUp holds one
         ' parameter's lower and upper bound, in the same slot order used there.
-        NumberVars = CType(-CInt(Vars.ProblemaSMAP.FlagUsaCrec), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaECoef), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaK2t), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaKkt), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaPes), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaSaturacao), Byte) + CType(-CInt(Vars.ProblemaSMAP.FlagUsaTC), Byte)
+        NumberVars = -(CInt(Vars.ProblemaSMAP.FlagUsaCrec) + CInt(Vars.ProblemaSMAP.FlagUsaECoef) + CInt(Vars.ProblemaSMAP.FlagUsaK2t) + CInt(Vars.ProblemaSMAP.FlagUsaKkt) + CInt(Vars.ProblemaSMAP.FlagUsaPes) + CInt(Vars.ProblemaSMAP.FlagUsaSaturacao) + CInt(Vars.ProblemaSMAP.FlagUsaTC))
 
         Dim vlrLow(NumberVars - 1) As Double
         Dim vlrUp(NumberVars - 1) As Double
