@@ -83,9 +83,9 @@ namespace EA.Net
             int m, n;
             int DEGeneration = 0;
             int iBest = 0;
-            int FFcounter;
+            int iNewBest;
             double[] indNew;
-            double[] popold3D;
+            double[] popoldFO;
             double[][] pop;
             double[][] popold;
             double tmpF;
@@ -100,7 +100,7 @@ namespace EA.Net
 
             vMelhor = new double[_NVars];
             indNew = new double[_NVars];
-            popold3D = new double[this._DEConfig.NP];
+            popoldFO = new double[this._DEConfig.NP];
             pop = new double[this._DEConfig.NP][];
             popold = new double[this._DEConfig.NP][];
             //************************************************************************************
@@ -114,17 +114,17 @@ namespace EA.Net
                     pop[m][n] = this._XLower[n] +
                          RND.rndDouble() * (this._XUpper[n] - this._XLower[n]);  // Inicializacao dos individuos
                 }
-                popold3D[m] = this._DEConfig.CalculaFO(pop[m]);
+                popoldFO[m] = this._DEConfig.CalculaFO(pop[m]);
             }
 
-            tmpF = popold3D[0];
+            tmpF = popoldFO[0];
             iBest = 0;
 
             for (i = 1; i <= this._DEConfig.NP - 1; i++)
             {
-                if (popold3D[i] < tmpF)
+                if (popoldFO[i] < tmpF)
                 {
-                    tmpF = popold3D[i];
+                    tmpF = popoldFO[i];
                     iBest = i;
                 }
             }
@@ -240,7 +240,7 @@ namespace EA.Net
                             }
                             r1a = (r1a + 1) % NVars;
                         }
-                    } // Estragegia rand_tobest_1_bin
+                    } // Estrategia rand_to_best_1_bin
                     else if (DEConfig.Estrategia == Vars.eEstrategiaDE.DE_rand_1_exp)
                     {
                         // Faz Alteracao a Partir de um Individuo Escolhido ao Acaso
@@ -311,10 +311,10 @@ namespace EA.Net
                     tmpFNew = this._DEConfig.CalculaFO(indNew);
 
 
-                    if (tmpFNew < popold3D[Cio])
+                    if (tmpFNew < popoldFO[Cio])
                     {
                         copyPoint(indNew, ref popold[Cio]);
-                        popold3D[Cio] = tmpFNew;
+                        popoldFO[Cio] = tmpFNew;
                         Std = 0;
                     }
                     else
@@ -331,18 +331,18 @@ namespace EA.Net
                 }
 
                 /* Update Best Metrics & insert into graphs*/
-                FFcounter = -1;
+                iNewBest = -1;
                 for (int k = 0; k <= this._DEConfig.NP - 1; k++)
                 {
-                    if (popold3D[k] < tmpF)
+                    if (popoldFO[k] < tmpF)
                     {
-                        tmpF = popold3D[k];
-                        FFcounter = k;
+                        tmpF = popoldFO[k];
+                        iNewBest = k;
                     }
                 }
-                if (FFcounter>-1)
+                if (iNewBest>-1)
                 {
-                    copyPoint(pop[FFcounter], ref vMelhor);
+                    copyPoint(pop[iNewBest], ref vMelhor);
                 }
 
 

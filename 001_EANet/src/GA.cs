@@ -56,7 +56,7 @@ namespace EA.Net
         public Genoma BestEver;    //best individual string found till now, i.e. couldn't find a better string
         private Genoma CurrentBest;//best individual string found in the current generation
 
-        #endregion Auxiliares
+        #endregion Parâmetros
 
 
         private List<double> _FOList = new List<double>();
@@ -261,7 +261,6 @@ namespace EA.Net
         {
             double temp = 0;
 
-            temp = 0;
             for (int i = 0; i <= NumVars - 1; i += 1)
             {
                 temp = temp + Math.Pow((OldPopulation[one].X[i] - OldPopulation[two].X[i]) /
@@ -541,7 +540,7 @@ namespace EA.Net
         }//end of GetDelta()
 
         /// <summary>
-        /// Function to find beta (for tting purpose) for two offsprings, given a random number between 0-1
+        /// Function to find beta (for fitting purpose) for two offsprings, given a random number between 0-1
         /// </summary>
         /// <param name="u"></param>
         /// <returns></returns>
@@ -666,7 +665,7 @@ namespace EA.Net
         /// <returns></returns>
         private int rnd(int low, int high)
         {
-            return (int)(rnd1.Next(low, high + 1));
+            return rnd1.Next(low, high + 1);
         }
         #endregion Process of Selection and Reproduction
     }
